@@ -1,0 +1,81 @@
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs Form1 as the program does, on a thread of its own with its messages pumped, and answers
+''' its dialogs from a timer as a user would.
+''' </summary>
+Module Ui
+    Public ReadOnly SoundCard As String = FindSoundCard()
+
+    Private Function FindSoundCard() As String
+        Dim folder = AppDomain.CurrentDomain.BaseDirectory
+        While Not Directory.Exists(Path.Combine(folder, "stubs", "soundcard"))
+            folder = Path.GetDirectoryName(folder.TrimEnd(Path.DirectorySeparatorChar))
+        End While
+        Return Path.Combine(folder, "stubs", "soundcard")
+    End Function
+
+    ''' <summary>Opens Form1 on the given sound card folder and hands it to the test body.</summary>
+    Sub WithForm(ByVal soundCardFolder As String, ByVal body As Action(Of Form1))
+        Dim failure As ExceptionDispatchInfo = Nothing
+        Dim thread As New Thread(Sub()
+                                     Environment.SetEnvironmentVariable("AUDIOCAPTURE_SOUNDCARD", soundCardFolder)
+                                     Dim form As New Form1()
+                                     Try
+                                         form.Show()
+                                         Pump(0.2)
+                                         body(form)
+                                     Catch ex As Exception
+                                         failure = ExceptionDispatchInfo.Capture(ex)
+                                     Finally
+                                         form.Dispose()
+                                     End Try
+                                 End Sub)
+        thread.SetApartmentState(ApartmentState.STA)
+        thread.Start()
+        thread.Join()
+        If failure IsNot Nothing Then failure.Throw()
+    End Sub
+
+    Sub Pump(ByVal seconds As Double)
+        Dim clock = Stopwatch.StartNew()
+        While clock.Elapsed.TotalSeconds < seconds
+            Application.DoEvents()
+            Thread.Sleep(5)
+        End While
+    End Sub
+
+    ''' <summary>Clicks the accept or OK button of the next modal dialog and returns its form.</summary>
+    Function AnswerNextDialog() As Func(Of Form)
+        Dim answered As Form = Nothing
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   For Each open As Form In Application.OpenForms
+                                       If open.Modal Then
+                                           answered = open
+                                           timer.Dispose()
+                                           Dim ok = If(open.AcceptButton, open.Controls.OfType(Of Button).First(Function(b) b.Text = "OK"))
+                                           ok.PerformClick()
+                                           Return
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+        Return Function() answered
+    End Function
+
+    ''' <summary>Clicks Start, saving to the file name given, and records for the given time.</summary>
+    Sub StartRecording(ByVal form As Form1, ByVal fileName As String, ByVal seconds As Double)
+        form.SaveFileDialog1.FileName = fileName
+        AnswerNextDialog()
+        form.btnStart.PerformClick()
+        Pump(seconds)
+    End Sub
+
+    Function TempFile(ByVal extension As String) As String
+        Return Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & extension)
+    End Function
+End Module
