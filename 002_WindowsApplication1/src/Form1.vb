@@ -107,6 +107,7 @@ Public Class Form1
         Else
             Me.AxAudioCapture1.CapturePlaybackDevice = False
         End If
+        Me.AxAudioCapture1.PlaybackDevice = Me.cboplaybackdevice.SelectedIndex
 
         'Set to show wave form or not
         Me.AxAudioCapture1.ShowWaveForm = Me.chkshowwaveform.Checked

@@ -21,6 +21,11 @@ Public Class Form1LoadTests
                                    For Each list In {form.cboaudiodevice, form.cboaudioinput, form.cboplaybackdevice}
                                        Assert.Equal(0, list.Items.Count)
                                    Next
+                                   ' With no device to record from, Start stays stopped.
+                                   Dim file = TempFile(".wav")
+                                   StartRecording(form, file, 0.3)
+                                   form.btnStop.PerformClick()
+                                   Assert.False(IO.File.Exists(file))
                                End Sub)
     End Sub
 End Class

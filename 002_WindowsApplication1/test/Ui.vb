@@ -67,12 +67,27 @@ Module Ui
         Return Function() answered
     End Function
 
-    ''' <summary>Clicks Start, saving to the file name given, and records for the given time.</summary>
-    Sub StartRecording(ByVal form As Form1, ByVal fileName As String, ByVal seconds As Double)
+    ''' <summary>Clicks Start, saving to the file name given, and records for the given time; the
+    ''' clock returned runs from the moment Start returned.</summary>
+    Function StartRecording(ByVal form As Form1, ByVal fileName As String, ByVal seconds As Double) As Stopwatch
         form.SaveFileDialog1.FileName = fileName
         AnswerNextDialog()
         form.btnStart.PerformClick()
+        Dim clock = Stopwatch.StartNew()
         Pump(seconds)
+        Return clock
+    End Function
+
+    ''' <summary>Moves a slider or scroll bar as the user does, raising its Scroll event.</summary>
+    Sub Scroll(ByVal control As Control, ByVal value As Integer)
+        Dim onScroll = control.GetType().GetMethod("OnScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If TypeOf control Is TrackBar Then
+            DirectCast(control, TrackBar).Value = value
+            onScroll.Invoke(control, {EventArgs.Empty})
+        Else
+            DirectCast(control, ScrollBar).Value = value
+            onScroll.Invoke(control, {New ScrollEventArgs(ScrollEventType.ThumbPosition, value)})
+        End If
     End Sub
 
     Function TempFile(ByVal extension As String) As String
