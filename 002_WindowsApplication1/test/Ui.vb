@@ -26,6 +26,7 @@ Module Ui
                                      Dim form As New Form1()
                                      Try
                                          form.Show()
+                                         AnswerDialogs()
                                          Pump(0.2)
                                          body(form)
                                      Catch ex As Exception
@@ -48,30 +49,29 @@ Module Ui
         End While
     End Sub
 
-    ''' <summary>Clicks the accept or OK button of the next modal dialog and returns its form.</summary>
-    Function AnswerNextDialog() As Func(Of Form)
-        Dim answered As Form = Nothing
+    ''' <summary>The dialogs answered so far in the running test.</summary>
+    Public Answered As List(Of Form)
+
+    ''' <summary>From now on, clicks the accept or OK button of every modal dialog that opens.</summary>
+    Private Sub AnswerDialogs()
+        Answered = New List(Of Form)
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
-                                   For Each open As Form In Application.OpenForms
-                                       If open.Modal Then
-                                           answered = open
-                                           timer.Dispose()
+                                   For Each open In Application.OpenForms.Cast(Of Form)().ToArray()
+                                       If open.Modal AndAlso Not Answered.Contains(open) Then
+                                           Answered.Add(open)
                                            Dim ok = If(open.AcceptButton, open.Controls.OfType(Of Button).First(Function(b) b.Text = "OK"))
                                            ok.PerformClick()
-                                           Return
                                        End If
                                    Next
                                End Sub
         timer.Start()
-        Return Function() answered
-    End Function
+    End Sub
 
     ''' <summary>Clicks Start, saving to the file name given, and records for the given time; the
     ''' clock returned runs from the moment Start returned.</summary>
     Function StartRecording(ByVal form As Form1, ByVal fileName As String, ByVal seconds As Double) As Stopwatch
         form.SaveFileDialog1.FileName = fileName
-        AnswerNextDialog()
         form.btnStart.PerformClick()
         Dim clock = Stopwatch.StartNew()
         Pump(seconds)
