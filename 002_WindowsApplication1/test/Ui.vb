@@ -32,6 +32,7 @@ Module Ui
                                      Catch ex As Exception
                                          failure = ExceptionDispatchInfo.Capture(ex)
                                      Finally
+                                         form.AxAudioCapture1.Stop()
                                          form.Dispose()
                                      End Try
                                  End Sub)
@@ -58,7 +59,7 @@ Module Ui
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
                                    For Each open In Application.OpenForms.Cast(Of Form)().ToArray()
-                                       If open.Modal AndAlso Not Answered.Contains(open) Then
+                                       If open.Modal Then
                                            Answered.Add(open)
                                            Dim ok = If(open.AcceptButton, open.Controls.OfType(Of Button).First(Function(b) b.Text = "OK"))
                                            ok.PerformClick()
