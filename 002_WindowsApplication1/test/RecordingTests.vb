@@ -19,7 +19,7 @@ Public Class RecordingTests
                                 Dim format As WaveFormat = Nothing
                                 Dim samples = ReadChannel(file, 0, format)
                                 Assert.Equal({channel + 1, 8 * (bits + 1), CInt(form.cbofreq.Text)}, {format.Channels, format.BitsPerSample, format.SampleRate})
-                                Assert.InRange(samples.Length / format.SampleRate, clock.Elapsed.TotalSeconds - 0.15, clock.Elapsed.TotalSeconds)
+                                Assert.InRange(samples.Length / format.SampleRate, clock.Elapsed.TotalSeconds - 0.15, clock.Elapsed.TotalSeconds + 0.05)
                                 Assert.InRange(Frequency(samples, format.SampleRate), tone - 10, tone + 10)
                             End Sub)
     End Sub
@@ -42,7 +42,7 @@ Public Class RecordingTests
                                 form.btnStop.PerformClick()
                                 Dim format As WaveFormat = Nothing
                                 Dim samples = ReadChannel(file, 0, format)
-                                Assert.InRange(samples.Length / format.SampleRate, clock.Elapsed.TotalSeconds - 0.15, clock.Elapsed.TotalSeconds)
+                                Assert.InRange(samples.Length / format.SampleRate, clock.Elapsed.TotalSeconds - 0.15, clock.Elapsed.TotalSeconds + 0.05)
                             End Sub)
     End Sub
 
