@@ -107,7 +107,6 @@ namespace AUDIOCAPTURELib {
             if (timer.Enabled) Capture();
             timer.Dispose();
             timer = null;
-            clock.Reset();
             HideWaveWindow();
             finish();
             device.Dispose();
