@@ -156,7 +156,11 @@ Public Class Form1
 
             Me.SaveFileDialog1.DefaultExt = "wav"
             Me.SaveFileDialog1.Filter = "Wave File (*.wav)|*.wav"
-            Me.SaveFileDialog1.ShowDialog()
+            If Me.SaveFileDialog1.ShowDialog() <> DialogResult.OK Then
+                ' Cancel records nothing; Stop unlocks what was locked above.
+                btnStop_Click(sender, e)
+                Exit Sub
+            End If
 
             strfilename = Me.SaveFileDialog1.FileName
             Me.txtfilename.Text = strfilename
@@ -167,7 +171,10 @@ Public Class Form1
         If Me.optwma.Checked Then
             Me.SaveFileDialog1.DefaultExt = "wma"
             Me.SaveFileDialog1.Filter = "WMA File (*.wma)|*.wma"
-            Me.SaveFileDialog1.ShowDialog()
+            If Me.SaveFileDialog1.ShowDialog() <> DialogResult.OK Then
+                btnStop_Click(sender, e)
+                Exit Sub
+            End If
 
             strfilename = Me.SaveFileDialog1.FileName
             Me.txtfilename.Text = strfilename
@@ -181,7 +188,10 @@ Public Class Form1
         If Me.optMP3.Checked Then
             Me.SaveFileDialog1.DefaultExt = "MP3"
             Me.SaveFileDialog1.Filter = "MP3 File (*.mp3)|*.mp3"
-            Me.SaveFileDialog1.ShowDialog()
+            If Me.SaveFileDialog1.ShowDialog() <> DialogResult.OK Then
+                btnStop_Click(sender, e)
+                Exit Sub
+            End If
 
             strfilename = Me.SaveFileDialog1.FileName
             Me.txtfilename.Text = strfilename
@@ -199,7 +209,9 @@ Public Class Form1
                 lngaudiobitrate = Val(Me.cbomp3bitrate.Items(Me.cbomp3bitrate.SelectedIndex)) 'get audiobitrate
                 If lngaudiobitrate > 160 Then
                     MsgBox("your bitrate must equal or smaller than 160")
-                    ' This returns before Start, after the save dialog has already been shown.
+                    ' This returns before Start, after the save dialog has already been shown, and
+                    ' unlocks what was locked above.
+                    btnStop_Click(sender, e)
                     Exit Sub
                 End If
             End If
@@ -213,7 +225,10 @@ Public Class Form1
         If Me.optM4a.Checked Then
             Me.SaveFileDialog1.DefaultExt = "M4a"
             Me.SaveFileDialog1.Filter = "M4a File (*.m4a)|*.m4a"
-            Me.SaveFileDialog1.ShowDialog()
+            If Me.SaveFileDialog1.ShowDialog() <> DialogResult.OK Then
+                btnStop_Click(sender, e)
+                Exit Sub
+            End If
 
             strfilename = Me.SaveFileDialog1.FileName
             Me.txtfilename.Text = strfilename

@@ -25,6 +25,18 @@ Public Class RecordingTests
     End Sub
 
     <Fact>
+    Public Sub CancellingTheSaveDialogRecordsNothing()
+        Dim file = TempFile(".wav")
+        WithForm(SoundCard, Sub(form)
+                                Cancelling = True
+                                StartRecording(form, file, 0.5)
+                                Assert.True(form.btnStart.Enabled)
+                                Assert.True(form.btnbgcolor.Enabled)
+                                Assert.False(IO.File.Exists(file))
+                            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PauseLeavesThePausedSpanOut()
         Dim file = TempFile(".wav")
         WithForm(SoundCard, Sub(form)

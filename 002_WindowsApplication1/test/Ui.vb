@@ -53,15 +53,19 @@ Module Ui
     ''' <summary>The dialogs answered so far in the running test.</summary>
     Public Answered As List(Of Form)
 
+    ''' <summary>When set, the dialogs are cancelled instead.</summary>
+    Public Cancelling As Boolean
+
     ''' <summary>From now on, clicks the accept or OK button of every modal dialog that opens.</summary>
     Private Sub AnswerDialogs()
         Answered = New List(Of Form)
+        Cancelling = False
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
                                    For Each open In Application.OpenForms.Cast(Of Form)().ToArray()
                                        If open.Modal Then
                                            Answered.Add(open)
-                                           Dim ok = If(open.AcceptButton, open.Controls.OfType(Of Button).First(Function(b) b.Text = "OK"))
+                                           Dim ok = If(Cancelling, open.CancelButton, If(open.AcceptButton, open.Controls.OfType(Of Button).First(Function(b) b.Text = "OK")))
                                            ok.PerformClick()
                                        End If
                                    Next
