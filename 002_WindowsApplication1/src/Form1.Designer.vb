@@ -59,7 +59,7 @@ Partial Class Form1
         Me.Label21 = New System.Windows.Forms.Label
         Me.txtfilename = New System.Windows.Forms.TextBox
         Me.optMP3 = New System.Windows.Forms.RadioButton
-        Me.Form1_Renamed = New System.Windows.Forms.GroupBox
+        Me.FrameOutputType = New System.Windows.Forms.GroupBox
         Me.txtm4aquality = New System.Windows.Forms.TextBox
         Me.label27 = New System.Windows.Forms.Label
         Me.chkautobandwidth = New System.Windows.Forms.CheckBox
@@ -109,7 +109,7 @@ Partial Class Form1
         CType(Me.TrackBar2, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Frame2.SuspendLayout()
         Me.Frame1.SuspendLayout()
-        Me.Form1_Renamed.SuspendLayout()
+        Me.FrameOutputType.SuspendLayout()
         CType(Me.NumericUpDownDivisor, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBox1.SuspendLayout()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -543,46 +543,46 @@ Partial Class Form1
         Me.optMP3.Text = "MP3"
         Me.optMP3.UseVisualStyleBackColor = False
         '
-        'Form1_Renamed
+        'FrameOutputType
         '
-        Me.Form1_Renamed.BackColor = System.Drawing.SystemColors.Control
-        Me.Form1_Renamed.Controls.Add(Me.txtm4aquality)
-        Me.Form1_Renamed.Controls.Add(Me.label27)
-        Me.Form1_Renamed.Controls.Add(Me.chkautobandwidth)
-        Me.Form1_Renamed.Controls.Add(Me.txtm4abandwidth)
-        Me.Form1_Renamed.Controls.Add(Me.label26)
-        Me.Form1_Renamed.Controls.Add(Me.txtm4aaudiobitrate)
-        Me.Form1_Renamed.Controls.Add(Me.label25)
-        Me.Form1_Renamed.Controls.Add(Me.optM4a)
-        Me.Form1_Renamed.Controls.Add(Me.Label15)
-        Me.Form1_Renamed.Controls.Add(Me.cbomp3freq)
-        Me.Form1_Renamed.Controls.Add(Me.cbomp3channel)
-        Me.Form1_Renamed.Controls.Add(Me.cbomp3bitrate)
-        Me.Form1_Renamed.Controls.Add(Me.optMP3)
-        Me.Form1_Renamed.Controls.Add(Me.cbowma)
-        Me.Form1_Renamed.Controls.Add(Me.cbobitpersample)
-        Me.Form1_Renamed.Controls.Add(Me.optwma)
-        Me.Form1_Renamed.Controls.Add(Me.cbofreq)
-        Me.Form1_Renamed.Controls.Add(Me.cboChannel)
-        Me.Form1_Renamed.Controls.Add(Me.optwave)
-        Me.Form1_Renamed.Controls.Add(Me.Label7)
-        Me.Form1_Renamed.Controls.Add(Me.Label8)
-        Me.Form1_Renamed.Controls.Add(Me.Label10)
-        Me.Form1_Renamed.Controls.Add(Me.Label9)
-        Me.Form1_Renamed.Controls.Add(Me.Label13)
-        Me.Form1_Renamed.Controls.Add(Me.Label14)
-        Me.Form1_Renamed.Controls.Add(Me.Label16)
-        Me.Form1_Renamed.Controls.Add(Me.Label17)
-        Me.Form1_Renamed.Controls.Add(Me.Label18)
-        Me.Form1_Renamed.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Form1_Renamed.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Form1_Renamed.Location = New System.Drawing.Point(494, 233)
-        Me.Form1_Renamed.Name = "Form1_Renamed"
-        Me.Form1_Renamed.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Form1_Renamed.Size = New System.Drawing.Size(409, 331)
-        Me.Form1_Renamed.TabIndex = 55
-        Me.Form1_Renamed.TabStop = False
-        Me.Form1_Renamed.Text = "Output Type"
+        Me.FrameOutputType.BackColor = System.Drawing.SystemColors.Control
+        Me.FrameOutputType.Controls.Add(Me.txtm4aquality)
+        Me.FrameOutputType.Controls.Add(Me.label27)
+        Me.FrameOutputType.Controls.Add(Me.chkautobandwidth)
+        Me.FrameOutputType.Controls.Add(Me.txtm4abandwidth)
+        Me.FrameOutputType.Controls.Add(Me.label26)
+        Me.FrameOutputType.Controls.Add(Me.txtm4aaudiobitrate)
+        Me.FrameOutputType.Controls.Add(Me.label25)
+        Me.FrameOutputType.Controls.Add(Me.optM4a)
+        Me.FrameOutputType.Controls.Add(Me.Label15)
+        Me.FrameOutputType.Controls.Add(Me.cbomp3freq)
+        Me.FrameOutputType.Controls.Add(Me.cbomp3channel)
+        Me.FrameOutputType.Controls.Add(Me.cbomp3bitrate)
+        Me.FrameOutputType.Controls.Add(Me.optMP3)
+        Me.FrameOutputType.Controls.Add(Me.cbowma)
+        Me.FrameOutputType.Controls.Add(Me.cbobitpersample)
+        Me.FrameOutputType.Controls.Add(Me.optwma)
+        Me.FrameOutputType.Controls.Add(Me.cbofreq)
+        Me.FrameOutputType.Controls.Add(Me.cboChannel)
+        Me.FrameOutputType.Controls.Add(Me.optwave)
+        Me.FrameOutputType.Controls.Add(Me.Label7)
+        Me.FrameOutputType.Controls.Add(Me.Label8)
+        Me.FrameOutputType.Controls.Add(Me.Label10)
+        Me.FrameOutputType.Controls.Add(Me.Label9)
+        Me.FrameOutputType.Controls.Add(Me.Label13)
+        Me.FrameOutputType.Controls.Add(Me.Label14)
+        Me.FrameOutputType.Controls.Add(Me.Label16)
+        Me.FrameOutputType.Controls.Add(Me.Label17)
+        Me.FrameOutputType.Controls.Add(Me.Label18)
+        Me.FrameOutputType.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FrameOutputType.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.FrameOutputType.Location = New System.Drawing.Point(494, 233)
+        Me.FrameOutputType.Name = "FrameOutputType"
+        Me.FrameOutputType.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.FrameOutputType.Size = New System.Drawing.Size(409, 331)
+        Me.FrameOutputType.TabIndex = 55
+        Me.FrameOutputType.TabStop = False
+        Me.FrameOutputType.Text = "Output Type"
         '
         'txtm4aquality
         '
@@ -1055,7 +1055,7 @@ Partial Class Form1
         Me.Controls.Add(Me.Frame1)
         Me.Controls.Add(Me.Label21)
         Me.Controls.Add(Me.txtfilename)
-        Me.Controls.Add(Me.Form1_Renamed)
+        Me.Controls.Add(Me.FrameOutputType)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.cboaudioinput)
         Me.Controls.Add(Me.Label12)
@@ -1072,8 +1072,8 @@ Partial Class Form1
         Me.Frame2.PerformLayout()
         Me.Frame1.ResumeLayout(False)
         Me.Frame1.PerformLayout()
-        Me.Form1_Renamed.ResumeLayout(False)
-        Me.Form1_Renamed.PerformLayout()
+        Me.FrameOutputType.ResumeLayout(False)
+        Me.FrameOutputType.PerformLayout()
         CType(Me.NumericUpDownDivisor, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
@@ -1119,7 +1119,7 @@ Partial Class Form1
     Public WithEvents Label21 As System.Windows.Forms.Label
     Public WithEvents txtfilename As System.Windows.Forms.TextBox
     Public WithEvents optMP3 As System.Windows.Forms.RadioButton
-    Public WithEvents Form1_Renamed As System.Windows.Forms.GroupBox
+    Public WithEvents FrameOutputType As System.Windows.Forms.GroupBox
     Friend WithEvents Label15 As System.Windows.Forms.Label
     Public WithEvents cbomp3freq As System.Windows.Forms.ComboBox
     Public WithEvents cbomp3channel As System.Windows.Forms.ComboBox
