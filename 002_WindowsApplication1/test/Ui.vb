@@ -65,8 +65,8 @@ Module Ui
                                    For Each open In Application.OpenForms.Cast(Of Form)().ToArray()
                                        If open.Modal Then
                                            Answered.Add(open)
-                                           Dim ok = If(Cancelling, open.CancelButton, If(open.AcceptButton, open.Controls.OfType(Of Button).First(Function(b) b.Text = "OK")))
-                                           ok.PerformClick()
+                                           Dim answer = If(Cancelling, open.CancelButton, If(open.AcceptButton, open.Controls.OfType(Of Button).First(Function(b) b.Text = "OK")))
+                                           answer.PerformClick()
                                        End If
                                    Next
                                End Sub
